@@ -6,7 +6,7 @@
     Private m_Values As List(Of t) = New List(Of t)
     Private m_Keys As ArrayList = New ArrayList
 #Region "Events"
-    Public Event ItemAdded(ByVal Item As t, ByVal Key As Integer)
+    Public Event ItemAdded(ByVal Item As t, ByVal Key As String)
     Public Event ItemRemoved(ByVal Index As Integer, ByVal Key As String)
     Public Event ItemChanged(ByVal Item As t, ByVal Index As Integer, ByVal Key As String)
     Public Event ItemInserted(ByVal Item As t, ByVal CurrentIndex As Integer, ByVal CurrentKey As String)
@@ -62,7 +62,7 @@
         Dim InsertionPointIndex As Integer = m_Keys.IndexOf(InsertionPointKey.ToUpper)
         m_Values.Insert(InsertionPointIndex, Value)
         m_Keys.Insert(InsertionPointIndex, Key.ToUpper)
-        RaiseEvent ItemInserted(Value, InsertionPointIndex, Key)
+        RaiseEvent ItemInserted(Value, InsertionPointIndex + 1, Key)
     End Sub
     ''' <summary>
     ''' This overload takes a zero-based index and raises no event.
@@ -91,7 +91,7 @@
             I = m_Keys.IndexOf(N)
             m_Values.RemoveAt(I)
             m_Keys.RemoveAt(I)
-            RaiseEvent ItemRemoved(I, Key)
+            RaiseEvent ItemRemoved(I + 1, Key)
         End If
     End Sub
     Public Sub Remove(ByVal Index As Integer)
