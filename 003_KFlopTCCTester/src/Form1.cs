@@ -173,7 +173,7 @@ namespace KFlopTCCTester
                     }
                     catch (Exception ex)
                     {
-                        Console.WriteLine("ERROR TRAPPED ATTEMPTING EXECUTION #" + Conversions.ToString(loop));
+                        Console.WriteLine("ERROR TRAPPED ATTEMPTING EXECUTION #" + Conversions.ToString(loop) + ": " + ex.Message);
                     }
                 }
                 else
