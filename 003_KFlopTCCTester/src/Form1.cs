@@ -1,5 +1,4 @@
 using KMotion_dotNet;
-using Microsoft.VisualBasic;
 using Microsoft.VisualBasic.CompilerServices;
 using System;
 using System.ComponentModel;
@@ -138,16 +137,16 @@ namespace KFlopTCCTester
             // get the current application folder
             applicationFolder = System.IO.Path.GetDirectoryName(Application.ExecutablePath);
             // perform some checks to see if the device is ready before we start calling KMotion functions
-            Console.WriteLine("  FIRMWARE v" + Conversions.ToString(ThisController.GetFirmwareVersion()));
+            Console.WriteLine("  FIRMWARE v" + ThisController.GetFirmwareVersion());
             int[] boards;
             // The returned board array is not used afterwards; only the count is printed.
             boards = ThisController.GetBoards(out int count);
-            Console.WriteLine("  Boards total: " + Conversions.ToString(count));
-            Console.WriteLine("  Board ID: " + Conversions.ToString(ThisController.BoardID));
-            Console.WriteLine("  Board Type: " + Conversions.ToString(ThisController.BoardType));
-            Console.WriteLine("  Board is connected: " + Conversions.ToString(ThisController.CheckConnected()));
+            Console.WriteLine("  Boards total: " + count);
+            Console.WriteLine("  Board ID: " + ThisController.BoardID);
+            Console.WriteLine("  Board Type: " + ThisController.BoardType);
+            Console.WriteLine("  Board is connected: " + ThisController.CheckConnected());
             // The readiness result is cast to int so its numeric value is what gets printed.
-            Console.WriteLine("  Board is ready: " + Conversions.ToString((int)ThisController.CheckIsReady()));
+            Console.WriteLine("  Board is ready: " + (int)ThisController.CheckIsReady());
             Console.WriteLine("--------------------------------------------------------------");
             // -------------------------------------------- LOOP=500 TO COMPILE AND DOWNLOAD A C SOURCE FILE with TCC67.exe Tester ---------------------------------------------
             // this demo uses an absolute path string
@@ -169,16 +168,16 @@ namespace KFlopTCCTester
                     {
                         // Use dll call to run "tcc67.exe sourcefile.c" to convert C source to COFF binary .out file
                         FullCoffPath = ThisController.CompileAndLoadCoff(4, FullCSourcePath, false);
-                        Console.WriteLine("Successful compilation/download #" + Conversions.ToString(loop) + " returned:<" + FullCoffPath + ">");
+                        Console.WriteLine("Successful compilation/download #" + loop + " returned:<" + FullCoffPath + ">");
                     }
                     catch (Exception ex)
                     {
-                        Console.WriteLine("ERROR TRAPPED ATTEMPTING EXECUTION #" + Conversions.ToString(loop) + ": " + ex.Message);
+                        Console.WriteLine("ERROR TRAPPED ATTEMPTING EXECUTION #" + loop + ": " + ex.Message);
                     }
                 }
                 else
                 {
-                    Console.WriteLine("ERROR: TCC67.exe is missing on attempt #" + Conversions.ToString(loop) + ". Stop attempting compiles.");
+                    Console.WriteLine("ERROR: TCC67.exe is missing on attempt #" + loop + ". Stop attempting compiles.");
                     // Exits the whole loop, not just this attempt, because every later attempt
                     // would find the compiler missing too.
                     break;
