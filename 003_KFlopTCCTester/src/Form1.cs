@@ -71,20 +71,18 @@ namespace KFlopTCCTester
             {
                 // The same delegate is used for both unsubscribe and subscribe, so replacing the
                 // controller moves the handler rather than attaching it twice.
-                KMConsoleHandler value1 = ThisController_MessageReceived;
-                var withBlock = _ThisController;
+                KMConsoleHandler handler = ThisController_MessageReceived;
                 // Null check: on the first assignment there is no previous controller to detach
                 // from.
-                if (withBlock is object)
+                if (_ThisController != null)
                 {
-                    withBlock.MessageReceived -= value1;
+                    _ThisController.MessageReceived -= handler;
                 }
 
                 _ThisController = value;
-                withBlock = _ThisController;
-                if (withBlock is object)
+                if (_ThisController != null)
                 {
-                    withBlock.MessageReceived += value1;
+                    _ThisController.MessageReceived += handler;
                 }
             }
         }
@@ -138,9 +136,8 @@ namespace KFlopTCCTester
             applicationFolder = System.IO.Path.GetDirectoryName(Application.ExecutablePath);
             // perform some checks to see if the device is ready before we start calling KMotion functions
             Console.WriteLine("  FIRMWARE v" + ThisController.GetFirmwareVersion());
-            int[] boards;
-            // The returned board array is not used afterwards; only the count is printed.
-            boards = ThisController.GetBoards(out int count);
+            // Only the board count is printed; the returned board array is not used.
+            ThisController.GetBoards(out int count);
             Console.WriteLine("  Boards total: " + count);
             Console.WriteLine("  Board ID: " + ThisController.BoardID);
             Console.WriteLine("  Board Type: " + ThisController.BoardType);
