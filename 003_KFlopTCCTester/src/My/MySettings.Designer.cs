@@ -24,8 +24,7 @@ namespace KFlopTCCTester.My
             {
                 if ((addedHandler == false))
                 {
-                    object obj = addedHandlerLockObject;
-                    global::System.Threading.Monitor.Enter(obj);
+                    global::System.Threading.Monitor.Enter(addedHandlerLockObject);
                     try
                     {
                         if ((addedHandler == false))
@@ -36,7 +35,7 @@ namespace KFlopTCCTester.My
                     }
                     finally
                     {
-                        global::System.Threading.Monitor.Exit(obj);
+                        global::System.Threading.Monitor.Exit(addedHandlerLockObject);
                     }
                 }
                 return defaultInstance;
