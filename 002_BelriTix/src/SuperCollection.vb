@@ -84,11 +84,11 @@
     End Function
 
     Public Sub Remove(ByVal Key As String)
-        Dim N As String = Key.ToUpper
+        Dim UpperKey As String = Key.ToUpper
         Dim I As Integer
         ' A missing key is ignored and raises no event.
-        If m_Keys.Contains(N) Then
-            I = m_Keys.IndexOf(N)
+        If m_Keys.Contains(UpperKey) Then
+            I = m_Keys.IndexOf(UpperKey)
             m_Values.RemoveAt(I)
             m_Keys.RemoveAt(I)
             RaiseEvent ItemRemoved(I + 1, Key)
@@ -124,24 +124,24 @@
         ' Out-of-range positions do nothing. Up on the first item and Down on the last leave
         ' the list unchanged.
         If I >= 0 And I <= m_Values.Count - 1 Then
-            Dim A As t = m_Values.Item(I)
-            Dim B As String = m_Keys(I)
+            Dim MovedValue As t = m_Values.Item(I)
+            Dim MovedKey As String = m_Keys(I)
             Select Case Direction
                 Case MoveDirection.Up
                     Dim J As Integer = I - 1
                     If J > -1 Then
                         m_Values.RemoveAt(Index - 1)
                         m_Keys.RemoveAt(Index - 1)
-                        m_Values.Insert(J, A)
-                        m_Keys.Insert(J, B.ToUpper)
+                        m_Values.Insert(J, MovedValue)
+                        m_Keys.Insert(J, MovedKey.ToUpper)
                     End If
                 Case MoveDirection.Down
                     Dim J As Integer = I + 1
                     If J < m_Values.Count Then
                         m_Values.RemoveAt(Index - 1)
                         m_Keys.RemoveAt(Index - 1)
-                        m_Values.Insert(J, A)
-                        m_Keys.Insert(J, B.ToUpper)
+                        m_Values.Insert(J, MovedValue)
+                        m_Keys.Insert(J, MovedKey.ToUpper)
                     End If
 
                 Case MoveDirection.Top
@@ -151,16 +151,16 @@
                     End If
                     m_Values.RemoveAt(Index - 1)
                     m_Keys.RemoveAt(Index - 1)
-                    m_Values.Insert(J, A)
-                    m_Keys.Insert(J, B.ToUpper)
+                    m_Values.Insert(J, MovedValue)
+                    m_Keys.Insert(J, MovedKey.ToUpper)
 
                 Case MoveDirection.Bottom
                     Dim J As Integer = m_Values.Count - 1
                     If J < m_Values.Count Then
                         m_Values.RemoveAt(Index - 1)
                         m_Keys.RemoveAt(Index - 1)
-                        m_Values.Insert(J, A)
-                        m_Keys.Insert(J, B.ToUpper)
+                        m_Values.Insert(J, MovedValue)
+                        m_Keys.Insert(J, MovedKey.ToUpper)
                     End If
 
             End Select
